@@ -1,6 +1,6 @@
 using System;
-using System.IO;
 using System.Windows;
+using System.Windows.Media.Imaging;
 using facebook.Components;
 
 namespace SmartFacebookEarth
@@ -10,9 +10,18 @@ namespace SmartFacebookEarth
         public MainWindow()
         {
             this.InitializeComponent();
+            Uri home = new Uri(AppDomain.CurrentDomain.BaseDirectory);
             FacebookService facebookservice1 = new FacebookService();
             browser.ObjectForScripting = new ObjectForScripting(this, facebookservice1);
-            browser.Navigate(new Uri(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "index.htm")));
+            foreach (string[] friend in facebookservice1.getfriends())
+            {
+                uc_Friend card = new uc_Friend();
+                card.txtname.Text = friend[1];
+                card.img1.Source = new BitmapImage(new Uri(home, friend[2]));
+                card.txtAbout.Text = friend[3];
+                pnlFriends.Children.Add(card);
+            }
+            browser.Navigate(new Uri(home, "index.htm"));
         }
     }
 }
