@@ -20,22 +20,22 @@ namespace SmartFacebookEarth
 
         }
 
-        private b withEventsField_msgfrm;
+        private b m_msgfrm;
         private b msgfrm
         {
-            get { return withEventsField_msgfrm; }
+            get { return m_msgfrm; }
             // Unhooking the old dialog before storing the new one keeps each send handled by the
             // current dialog only.
             set
             {
-                if (withEventsField_msgfrm != null)
+                if (m_msgfrm != null)
                 {
-                    withEventsField_msgfrm.SendMessage -= msgfrm_SendMessage;
+                    m_msgfrm.SendMessage -= msgfrm_SendMessage;
                 }
-                withEventsField_msgfrm = value;
-                if (withEventsField_msgfrm != null)
+                m_msgfrm = value;
+                if (m_msgfrm != null)
                 {
-                    withEventsField_msgfrm.SendMessage += msgfrm_SendMessage;
+                    m_msgfrm.SendMessage += msgfrm_SendMessage;
                 }
             }
         }
